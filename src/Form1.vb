@@ -319,13 +319,13 @@ Public Class Form1
                 ' px minimum below that.
                 PBarAmbient.Width = CInt((Ambient_Temp * 1.8) + 32)
 
-                If (Ambient_Temp * 1.8) + 32 > 140 Then                                     ' 140 is the max width of the bar so we don't want to 
-                    PBarAmbient.Width = 140                                                 ' exceed it
-                End If
                 If Ambient_Temp < -17 Then
                     PBarAmbient.Width = 2
                 Else
                     PBarAmbient.Width = CInt((Ambient_Temp * 1.8) + 32)
+                End If
+                If (Ambient_Temp * 1.8) + 32 > 140 Then                                     ' 140 is the max width of the bar so we don't want to 
+                    PBarAmbient.Width = 140                                                 ' exceed it
                 End If
 
                 If Sky_Temp < -17 Then
@@ -337,7 +337,7 @@ Public Class Form1
                     PBarSky.Width = 140
                 End If
 
-                If (PBarDew.Width = (Ambient_Temp - (100 - Humidity) / 5) + 18) < -17 Then
+                If (Ambient_Temp - (100 - Humidity) / 5) < -17 Then
                     PBarDew.Width = 2
                 Else
                     PBarDew.Width = CInt(((Ambient_Temp - (100 - Humidity) / 5) * 1.8) + 32)
@@ -370,7 +370,7 @@ Public Class Form1
                     PBarSky.Width = 140
                 End If
 
-                If (PBarDew.Width = (Ambient_Temp - (100 - Humidity) / 5) + 18) < -17 Then
+                If (Ambient_Temp - (100 - Humidity) / 5) < -17 Then
                     PBarDew.Width = 2
                 Else
                     PBarDew.Width = CInt(Ambient_Temp - (100 - Humidity) / 5 + 50.4)
@@ -719,6 +719,7 @@ Public Class Form1
             Dim structuredTime As String = timeNow.ToString("h:mm:ss tt")
             Dim errorFile As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & _
             "\Gallavex\SkyAlert\skyalertremote_error.txt"
+            My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Gallavex\SkyAlert")
 
 
             If My.Computer.FileSystem.FileExists(errorFile) Then

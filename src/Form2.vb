@@ -14,7 +14,7 @@ Public Class Form2
 
             ' Logging starts only here. An empty path or the bare name "remotelog.txt" counts as
             ' no file chosen.
-            Form1.Timer_Main.Interval = 10000
+            Form1.Timer_Main.Interval = IntervalNmUpDn.Value * 1000
             Form1.Timer_Main.Enabled = True
 
 
