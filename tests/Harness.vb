@@ -64,6 +64,14 @@ Module Harness
         Return Forms.Form1
     End Function
 
+    ' Starts the program with a sensor stand-in, answering with these lines, as its saved port and
+    ' with a data file beside it, and runs the steps on the UI thread.
+    Sub WithSensor(reading As String(), steps As Action(Of Remote_Sensor_Logger.Form1, Sensor))
+        Using sensor As New Sensor(reading)
+            OnUi(Sub() steps(Start(sensor.Port, sensor.DataFile), sensor))
+        End Using
+    End Sub
+
     ' Pumps the UI thread's messages until done, or False after the given time.
     Function WaitFor(done As Func(Of Boolean), Optional seconds As Double = 10) As Boolean
         Dim deadline = Date.Now.AddSeconds(seconds)

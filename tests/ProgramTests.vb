@@ -8,29 +8,23 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub StartConnectsToTheSavedPortAndShowsTheReading()
-        Using sensor As New Sensor(Reading)
-            OnUi(Sub()
-                     Dim main = Start(sensor.Port, sensor.DataFile)
-                     Assert.Equal({"20 °C", "-5 °C", "100 %", "50 %", "12 °C", "60 %", "3.5 mph", "29.92"}, Labels(main))
-                     Assert.Equal("Connected", Forms.Form2.lblComResult.Text)
-                     Assert.True(main.Timer_Main.Enabled)
-                     Dim shown = Date.ParseExact(main.lblTimeofDay.Text, "h:mm tt  MM/dd/yyyy", Globalization.CultureInfo.CurrentCulture)
-                     Assert.InRange(Date.Now - shown, TimeSpan.Zero, TimeSpan.FromMinutes(2))
-                 End Sub)
-        End Using
+        WithSensor(Reading, Sub(main, sensor)
+                 Assert.Equal({"20 °C", "-5 °C", "100 %", "50 %", "12 °C", "60 %", "3.5 mph", "29.92"}, Labels(main))
+                 Assert.Equal("Connected", Forms.Form2.lblComResult.Text)
+                 Assert.True(main.Timer_Main.Enabled)
+                 Dim shown = Date.ParseExact(main.lblTimeofDay.Text, "h:mm tt  MM/dd/yyyy", Globalization.CultureInfo.CurrentCulture)
+                 Assert.InRange(Date.Now - shown, TimeSpan.Zero, TimeSpan.FromMinutes(2))
+             End Sub)
     End Sub
 
     <Fact>
     Public Sub SettingsListsThePortsFoundAndPausesPolling()
-        Using sensor As New Sensor(Reading)
-            OnUi(Sub()
-                     Dim main = Start(sensor.Port, sensor.DataFile)
-                     main.ToolStripMenuItem1.PerformClick()
-                     Assert.True(Forms.Form2.Visible)
-                     Assert.Equal(IO.Ports.SerialPort.GetPortNames(), Forms.Form2.ComPortCombo.Items.Cast(Of String)())
-                     Assert.False(main.Timer_Main.Enabled)
-                 End Sub)
-        End Using
+        WithSensor(Reading, Sub(main, sensor)
+                 main.ToolStripMenuItem1.PerformClick()
+                 Assert.True(Forms.Form2.Visible)
+                 Assert.Equal(IO.Ports.SerialPort.GetPortNames(), Forms.Form2.ComPortCombo.Items.Cast(Of String)())
+                 Assert.False(main.Timer_Main.Enabled)
+             End Sub)
     End Sub
 
     <Fact>
@@ -72,22 +66,19 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub SaveExitPollsAtTheChosenIntervalOrAsksForADataPath()
-        Using sensor As New Sensor(Reading)
-            OnUi(Sub()
-                     Dim main = Start(sensor.Port, sensor.DataFile)
-                     main.ToolStripMenuItem1.PerformClick()
-                     Forms.Form2.IntervalNmUpDn.Value = 30
-                     Forms.Form2.Button2.PerformClick()
-                     Assert.False(Forms.Form2.Visible)
-                     Assert.Equal(30000, main.Timer_Main.Interval)
-                     Assert.True(main.Timer_Main.Enabled)
+        WithSensor(Reading, Sub(main, sensor)
+                 main.ToolStripMenuItem1.PerformClick()
+                 Forms.Form2.IntervalNmUpDn.Value = 30
+                 Forms.Form2.Button2.PerformClick()
+                 Assert.False(Forms.Form2.Visible)
+                 Assert.Equal(30000, main.Timer_Main.Interval)
+                 Assert.True(main.Timer_Main.Enabled)
 
-                     Start().ToolStripMenuItem1.PerformClick()
-                     Dim seen = Answering(Sub() Forms.Form2.Button2.PerformClick())
-                     Assert.EndsWith("Please choose a valid data path", seen(0))
-                     Assert.Equal("Choose a location to save the remotedata.txt file.", seen(1))
-                 End Sub)
-        End Using
+                 Start().ToolStripMenuItem1.PerformClick()
+                 Dim seen = Answering(Sub() Forms.Form2.Button2.PerformClick())
+                 Assert.EndsWith("Please choose a valid data path", seen(0))
+                 Assert.Equal("Choose a location to save the remotedata.txt file.", seen(1))
+             End Sub)
     End Sub
 
     ' Each reply form of the sensor's firmware, as the data file gets it and the labels show it.
@@ -96,15 +87,12 @@ Public Class ProgramTests
     <InlineData("Data-1.85|20|-5|500|400|60|512|1", "Data|20|-5|500|400|60|512|1|1.85", "Firmware version 1.85", "0")>
     <InlineData("Data-1.95|20|-5|500|400|60|512|1|101325", "Data|20|-5|500|400|60|512|1|1.95|0|29.92", "Firmware version 1.95", "29.92")>
     Public Sub APollWritesTheDataFileAndShowsTheReading(reply As String, dataFile As String, firmware As String, pressure As String)
-        Using sensor As New Sensor(reply.Split("|"c))
-            OnUi(Sub()
-                     Dim main = Start(sensor.Port, sensor.DataFile)
-                     Assert.Equal(dataFile.Split("|"c), File.ReadAllLines(sensor.DataFile))
-                     Assert.Equal(firmware, Forms.Form3.lbl_Firmwareversion.Text)
-                     Assert.Equal(pressure, main.Baro_Label.Text)
-                     Assert.Equal(main.Humidity_Label.Text, If(reply.Contains("120"), "100 %", "60 %"))
-                 End Sub)
-        End Using
+        WithSensor(reply.Split("|"c), Sub(main, sensor)
+                 Assert.Equal(dataFile.Split("|"c), File.ReadAllLines(sensor.DataFile))
+                 Assert.Equal(firmware, Forms.Form3.lbl_Firmwareversion.Text)
+                 Assert.Equal(pressure, main.Baro_Label.Text)
+                 Assert.Equal(main.Humidity_Label.Text, If(reply.Contains("120"), "100 %", "60 %"))
+             End Sub)
     End Sub
 
     <Fact>
@@ -192,41 +180,35 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub FarenheitChosenInSettingsIsKeptAndShownAtTheNextReading()
-        Using sensor As New Sensor(Reading)
-            OnUi(Sub()
-                     Dim main = Start(sensor.Port, sensor.DataFile)
-                     main.ToolStripMenuItem1.PerformClick()
-                     Forms.Form2.RadioButtonFarenheit.PerformClick()
-                     Forms.Form2.Button2.PerformClick()
-                     Assert.True(Settings.RBFarenheit)
-                     Assert.False(Settings.RBCelsius)
-                     main.Timer_Main.Interval = 100
-                     Assert.True(WaitFor(Function() main.Ambient_Label.Text = "68 °F"))
-                     Assert.Equal({"68 °F", "23 °F", "53.6 °F"}, {main.Ambient_Label.Text, main.Sky_Label.Text, main.Dew_Label.Text})
-                 End Sub)
-        End Using
+        WithSensor(Reading, Sub(main, sensor)
+                 main.ToolStripMenuItem1.PerformClick()
+                 Forms.Form2.RadioButtonFarenheit.PerformClick()
+                 Forms.Form2.Button2.PerformClick()
+                 Assert.True(Settings.RBFarenheit)
+                 Assert.False(Settings.RBCelsius)
+                 main.Timer_Main.Interval = 100
+                 Assert.True(WaitFor(Function() main.Ambient_Label.Text = "68 °F"))
+                 Assert.Equal({"68 °F", "23 °F", "53.6 °F"}, {main.Ambient_Label.Text, main.Sky_Label.Text, main.Dew_Label.Text})
+             End Sub)
     End Sub
 
     <Fact>
     Public Sub ASilentSensorIsRetriedLoggedAndResetThenPollingResumes()
-        Using sensor As New Sensor(Reading)
-            OnUi(Sub()
-                     Dim main = Start(sensor.Port, sensor.DataFile)
-                     File.Delete(ErrorLog)
-                     sensor.Answer()
-                     main.RequestData()
-                     Assert.Equal("Resetting port...", main.Write_Label.Text)
-                     Dim log = File.ReadAllLines(ErrorLog)
-                     Assert.Matches(" Reset Port on ", log(0))
-                     Assert.StartsWith("Port reset successfully. Reset Port. on ", log(1))
-                     Assert.True(main.myPort.IsOpen)
-                     Assert.True(main.Timer_Main.Enabled)
+        WithSensor(Reading, Sub(main, sensor)
+                 File.Delete(ErrorLog)
+                 sensor.Answer()
+                 main.RequestData()
+                 Assert.Equal("Resetting port...", main.Write_Label.Text)
+                 Dim log = File.ReadAllLines(ErrorLog)
+                 Assert.Matches(" Reset Port on ", log(0))
+                 Assert.StartsWith("Port reset successfully. Reset Port. on ", log(1))
+                 Assert.True(main.myPort.IsOpen)
+                 Assert.True(main.Timer_Main.Enabled)
 
-                     sensor.Answer(Reading.Select(Function(line) If(line = "20", "21", line)).ToArray())
-                     main.Timer_Main.Interval = 100
-                     Assert.True(WaitFor(Function() main.Ambient_Label.Text = "21 °C"))
-                 End Sub)
-        End Using
+                 sensor.Answer(Reading.Select(Function(line) If(line = "20", "21", line)).ToArray())
+                 main.Timer_Main.Interval = 100
+                 Assert.True(WaitFor(Function() main.Ambient_Label.Text = "21 °C"))
+             End Sub)
     End Sub
 
     <Fact>
@@ -300,14 +282,11 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub ExitClosesThePortAndTheWindow()
-        Using sensor As New Sensor(Reading)
-            OnUi(Sub()
-                     Dim main = Start(sensor.Port, sensor.DataFile)
-                     main.ExitMenuItem.PerformClick()
-                     Assert.False(main.myPort.IsOpen)
-                     Assert.False(main.Visible)
-                 End Sub)
-        End Using
+        WithSensor(Reading, Sub(main, sensor)
+                 main.ExitMenuItem.PerformClick()
+                 Assert.False(main.myPort.IsOpen)
+                 Assert.False(main.Visible)
+             End Sub)
     End Sub
 
 End Class
