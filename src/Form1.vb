@@ -241,6 +241,8 @@ Public Class Form1
 
 
             If Humidity > 100 Then Humidity = 100
+            ' A whole reading clears the count, so only errors in a row reach the port reset.
+            retryCount = 0
 
 
             ' WriteFile runs before scaleChange converts Wind_Speed, so the file gets the raw wind
@@ -256,8 +258,14 @@ Public Class Form1
 
             If retryCount < 3 Then
                 Write_Label.Text = "Error reading data, retrying..."
-                ' Retries recurse up to three times. retryCount is shared with Connect and
-                ' WriteFile, so their failures count toward this limit as well.
+                ' Retries recurse up to three times, each asking the sensor again, so the reply is
+                ' read from its header. retryCount is shared with Connect and WriteFile, so their
+                ' failures count toward this limit as well.
+                Try
+                    myPort.DiscardInBuffer()
+                    myPort.WriteLine("send")
+                Catch sendError As Exception
+                End Try
                 GetData()
                 Exit Sub
             Else

@@ -196,6 +196,13 @@ Public Class ProgramTests
     Public Sub ASilentSensorIsRetriedLoggedAndResetThenPollingResumes()
         WithSensor(Reading, Sub(main, sensor)
                  File.Delete(ErrorLog)
+                 ' A reply cut short is asked for again, and the whole one taken.
+                 sensor.Answer(Reading.Take(3).ToArray())
+                 Task.Delay(250).ContinueWith(Sub(t) sensor.Answer(Reading.Select(Function(line) If(line = "20", "22", line)).ToArray()))
+                 main.RequestData()
+                 Assert.Equal("22 °C", main.Ambient_Label.Text)
+                 Assert.False(File.Exists(ErrorLog))
+
                  sensor.Answer()
                  main.RequestData()
                  Assert.Equal("Resetting port...", main.Write_Label.Text)
