@@ -40,14 +40,14 @@ Partial Class Form1
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SettingsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UpdateMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContentsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Dew_Label = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
@@ -208,7 +208,7 @@ Partial Class Form1
         'MenuStrip1
         '
         Me.MenuStrip1.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EditToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(327, 24)
@@ -234,23 +234,23 @@ Partial Class Form1
         Me.ExitMenuItem.Size = New System.Drawing.Size(92, 22)
         Me.ExitMenuItem.Text = "Exit"
         '
-        'EditToolStripMenuItem
+        'ToolsToolStripMenuItem
         '
-        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1})
-        Me.EditToolStripMenuItem.Name = "EditToolStripMenuItem"
-        Me.EditToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
-        Me.EditToolStripMenuItem.Text = "Tools"
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsMenuItem})
+        Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
+        Me.ToolsToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
+        Me.ToolsToolStripMenuItem.Text = "Tools"
         '
-        'ToolStripMenuItem1
+        'SettingsMenuItem
         '
-        Me.ToolStripMenuItem1.Image = CType(resources.GetObject("ToolStripMenuItem1.Image"), System.Drawing.Image)
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(152, 22)
-        Me.ToolStripMenuItem1.Text = "Settings"
+        Me.SettingsMenuItem.Image = CType(resources.GetObject("SettingsMenuItem.Image"), System.Drawing.Image)
+        Me.SettingsMenuItem.Name = "SettingsMenuItem"
+        Me.SettingsMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.SettingsMenuItem.Text = "Settings"
         '
         'HelpToolStripMenuItem
         '
-        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UpdateMenuItem, Me.ToolStripSeparator2, Me.ToolStripMenuItem3, Me.ToolStripSeparator3, Me.ToolStripMenuItem2})
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UpdateMenuItem, Me.ToolStripSeparator2, Me.ContentsMenuItem, Me.ToolStripSeparator3, Me.AboutMenuItem})
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.HelpToolStripMenuItem.Text = "Help"
@@ -267,24 +267,24 @@ Partial Class Form1
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(177, 6)
         '
-        'ToolStripMenuItem3
+        'ContentsMenuItem
         '
-        Me.ToolStripMenuItem3.Image = Global.Remote_Sensor_Logger.My.Resources.Resources.whrstart
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(180, 22)
-        Me.ToolStripMenuItem3.Text = "Contents"
+        Me.ContentsMenuItem.Image = Global.Remote_Sensor_Logger.My.Resources.Resources.whrstart
+        Me.ContentsMenuItem.Name = "ContentsMenuItem"
+        Me.ContentsMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.ContentsMenuItem.Text = "Contents"
         '
         'ToolStripSeparator3
         '
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         Me.ToolStripSeparator3.Size = New System.Drawing.Size(177, 6)
         '
-        'ToolStripMenuItem2
+        'AboutMenuItem
         '
-        Me.ToolStripMenuItem2.Image = Global.Remote_Sensor_Logger.My.Resources.Resources.s021
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(180, 22)
-        Me.ToolStripMenuItem2.Text = "About..."
+        Me.AboutMenuItem.Image = Global.Remote_Sensor_Logger.My.Resources.Resources.s021
+        Me.AboutMenuItem.Name = "AboutMenuItem"
+        Me.AboutMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.AboutMenuItem.Text = "About..."
         '
         'Dew_Label
         '
@@ -499,7 +499,7 @@ Partial Class Form1
     Friend WithEvents Wind_Label As System.Windows.Forms.Label
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents Timer_Main As System.Windows.Forms.Timer
@@ -507,10 +507,10 @@ Partial Class Form1
     Friend WithEvents TimerLabel As System.Windows.Forms.Timer
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblTimeofDay As System.Windows.Forms.Label
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContentsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents TimerRetry As System.Windows.Forms.Timer
     Friend WithEvents TimerConnect As System.Windows.Forms.Timer

@@ -671,13 +671,13 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub SettingsMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsMenuItem.Click
         Form2.Visible = True
         ' Polling pauses while settings are open.
         Timer_Main.Enabled = False
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub ContentsMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsMenuItem.Click
         Try
             System.Diagnostics.Process.Start("http://gallavex.example/skyalertremoteusersguide.html")
         Catch ex As System.ComponentModel.Win32Exception
@@ -689,7 +689,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub AboutMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
         Form3.Visible = True
     End Sub
 

@@ -20,7 +20,7 @@ Public Class ProgramTests
     <Fact>
     Public Sub SettingsListsThePortsFoundAndPausesPolling()
         WithSensor(Reading, Sub(main, sensor)
-                 main.ToolStripMenuItem1.PerformClick()
+                 main.SettingsMenuItem.PerformClick()
                  Assert.True(Forms.Form2.Visible)
                  Assert.Equal(IO.Ports.SerialPort.GetPortNames(), Forms.Form2.ComPortCombo.Items.Cast(Of String)())
                  Assert.False(main.Timer_Main.Enabled)
@@ -32,7 +32,7 @@ Public Class ProgramTests
         Using sensor As New Sensor(Reading), silent As New Sensor()
             OnUi(Sub()
                      Dim main = Start(dataPath:=sensor.DataFile)
-                     main.ToolStripMenuItem1.PerformClick()
+                     main.SettingsMenuItem.PerformClick()
                      Forms.Form2.ComPortCombo.Text = silent.Port
                      Forms.Form2.btnConnect.PerformClick()
                      Assert.Equal("Not Connected", Forms.Form2.lblComResult.Text)
@@ -40,7 +40,7 @@ Public Class ProgramTests
                      Assert.False(main.Timer_Main.Enabled)
 
                      main = Start(dataPath:=sensor.DataFile)
-                     main.ToolStripMenuItem1.PerformClick()
+                     main.SettingsMenuItem.PerformClick()
                      Forms.Form2.IntervalNmUpDn.Value = 30
                      Forms.Form2.ComPortCombo.Text = sensor.Port
                      Forms.Form2.btnConnect.PerformClick()
@@ -57,7 +57,7 @@ Public Class ProgramTests
     Public Sub SaveToKeepsTheChosenDataPath()
         OnUi(Sub()
                  Dim chosen = Path.Combine(Path.GetTempPath(), "chosen.txt")
-                 Start().ToolStripMenuItem1.PerformClick()
+                 Start().SettingsMenuItem.PerformClick()
                  Answering(Sub() Forms.Form2.btnSaveDialog.PerformClick(), chosen)
                  Assert.Equal(chosen, Forms.Form1.remotelogdata)
                  Assert.Equal(chosen, Settings.remotelogdata)
@@ -67,14 +67,14 @@ Public Class ProgramTests
     <Fact>
     Public Sub SaveExitPollsAtTheChosenIntervalOrAsksForADataPath()
         WithSensor(Reading, Sub(main, sensor)
-                 main.ToolStripMenuItem1.PerformClick()
+                 main.SettingsMenuItem.PerformClick()
                  Forms.Form2.IntervalNmUpDn.Value = 30
                  Forms.Form2.Button2.PerformClick()
                  Assert.False(Forms.Form2.Visible)
                  Assert.Equal(30000, main.Timer_Main.Interval)
                  Assert.True(main.Timer_Main.Enabled)
 
-                 Start().ToolStripMenuItem1.PerformClick()
+                 Start().SettingsMenuItem.PerformClick()
                  Dim seen = Answering(Sub() Forms.Form2.Button2.PerformClick())
                  Assert.EndsWith("Please choose a valid data path", seen(0))
                  Assert.Equal("Choose a location to save the remotedata.txt file.", seen(1))
@@ -181,7 +181,7 @@ Public Class ProgramTests
     <Fact>
     Public Sub FarenheitChosenInSettingsIsKeptAndShownAtTheNextReading()
         WithSensor(Reading, Sub(main, sensor)
-                 main.ToolStripMenuItem1.PerformClick()
+                 main.SettingsMenuItem.PerformClick()
                  Forms.Form2.RadioButtonFarenheit.PerformClick()
                  Forms.Form2.Button2.PerformClick()
                  Assert.True(Settings.RBFarenheit)
@@ -242,7 +242,7 @@ Public Class ProgramTests
         OnUi(Sub()
                  Dim main = Start()
                  ' Mono hands no URL to a browser, so here the program says why.
-                 Assert.Single(Answering(Sub() main.ToolStripMenuItem3.PerformClick()))
+                 Assert.Single(Answering(Sub() main.ContentsMenuItem.PerformClick()))
              End Sub)
     End Sub
 
@@ -250,7 +250,7 @@ Public Class ProgramTests
     Public Sub AboutShowsTheVersions()
         OnUi(Sub()
                  Dim main = Start()
-                 main.ToolStripMenuItem2.PerformClick()
+                 main.AboutMenuItem.PerformClick()
                  Assert.True(Forms.Form3.Visible)
                  Assert.Equal("SkyAlert Remote version 1.31", Forms.Form3.lblVersion.Text)
                  Assert.Equal("Firmware version N/A", Forms.Form3.lbl_Firmwareversion.Text)
