@@ -37,7 +37,7 @@ Partial Class Form2
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.RadioButtonFarenheit = New System.Windows.Forms.RadioButton
         Me.RadioButtonCelsius = New System.Windows.Forms.RadioButton
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.btnSaveExit = New System.Windows.Forms.Button
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.GroupBox1.SuspendLayout()
         CType(Me.IntervalNmUpDn, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -206,14 +206,14 @@ Partial Class Form2
         Me.RadioButtonCelsius.Text = "Celsius"
         Me.RadioButtonCelsius.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btnSaveExit
         '
-        Me.Button2.Location = New System.Drawing.Point(240, 242)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 28
-        Me.Button2.Text = "Save/Exit"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnSaveExit.Location = New System.Drawing.Point(240, 242)
+        Me.btnSaveExit.Name = "btnSaveExit"
+        Me.btnSaveExit.Size = New System.Drawing.Size(75, 23)
+        Me.btnSaveExit.TabIndex = 28
+        Me.btnSaveExit.Text = "Save/Exit"
+        Me.btnSaveExit.UseVisualStyleBackColor = True
         '
         'Form2
         '
@@ -221,7 +221,7 @@ Partial Class Form2
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(331, 275)
         Me.ControlBox = False
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.btnSaveExit)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
@@ -247,7 +247,7 @@ Partial Class Form2
     Friend WithEvents btnSaveDialog As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnSaveExit As System.Windows.Forms.Button
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents IntervalNmUpDn As System.Windows.Forms.NumericUpDown

@@ -4,7 +4,7 @@ Public Class Form2
     ''' Settings are saved before the data path is checked, so the port, interval and scale persist
     ''' even when the user is sent back to choose a file.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
 
         'save settings
         My.Settings.Save()

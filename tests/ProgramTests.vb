@@ -69,13 +69,13 @@ Public Class ProgramTests
         WithSensor(Reading, Sub(main, sensor)
                  main.SettingsMenuItem.PerformClick()
                  Forms.Form2.IntervalNmUpDn.Value = 30
-                 Forms.Form2.Button2.PerformClick()
+                 Forms.Form2.btnSaveExit.PerformClick()
                  Assert.False(Forms.Form2.Visible)
                  Assert.Equal(30000, main.Timer_Main.Interval)
                  Assert.True(main.Timer_Main.Enabled)
 
                  Start().SettingsMenuItem.PerformClick()
-                 Dim seen = Answering(Sub() Forms.Form2.Button2.PerformClick())
+                 Dim seen = Answering(Sub() Forms.Form2.btnSaveExit.PerformClick())
                  Assert.EndsWith("Please choose a valid data path", seen(0))
                  Assert.Equal("Choose a location to save the remotedata.txt file.", seen(1))
              End Sub)
@@ -183,7 +183,7 @@ Public Class ProgramTests
         WithSensor(Reading, Sub(main, sensor)
                  main.SettingsMenuItem.PerformClick()
                  Forms.Form2.RadioButtonFarenheit.PerformClick()
-                 Forms.Form2.Button2.PerformClick()
+                 Forms.Form2.btnSaveExit.PerformClick()
                  Assert.True(Settings.RBFarenheit)
                  Assert.False(Settings.RBCelsius)
                  main.Timer_Main.Interval = 100
