@@ -19,7 +19,7 @@ Public Class Form1
     Public Wind_Speed As Double
     Public myPort As New SerialPort
     Public remotelogdata As String
-    Public dummy As String
+    Public dataHeader As String
     Public errorCount As Integer
     Public windSpeedZeroAdjust, TMP_Therm_ADunits, windSpeedVolts, ZeroWind_ADunits As Double
     Public zerowindvolts, differential, previousWindSpeed As Double
@@ -201,7 +201,7 @@ Public Class Form1
             ' Lines must be read in the sensor's order: header, six values, then power check only
             ' when the header has a "-", then pressure only for firmware 1.9 and later. Reading
             ' one line too few or too many shifts every later value.
-            dummy = myPort.ReadLine                     ' Data header
+            dataHeader = myPort.ReadLine                ' Data header
             Ambient_Temp = Val(myPort.ReadLine)         ' Ambient temp
             Sky_Temp = Val(myPort.ReadLine)            ' Sky temp
             Moisture = Val(myPort.ReadLine)            ' Moisture
@@ -209,15 +209,15 @@ Public Class Form1
             Humidity = Val(myPort.ReadLine)            ' Humidity
             Wind_Speed = Val(myPort.ReadLine)          ' wind speed
 
-            If dummy.Contains("-") Then
+            If dataHeader.Contains("-") Then
                 powerCheck = Val(myPort.ReadLine)       ' power check
                 extendedData = True
                 ' The text after the last "-" is taken with its final character dropped. For a
                 ' header ending "-1.95x", the tail "1.95x" has 5 characters and 4 are kept, giving
                 ' "1.95". An empty tail asks for length -1, which throws and falls into the retry
                 ' path.
-                Dim firmwareVersionCount As Int32 = dummy.Substring(dummy.LastIndexOf("-") + 1).Count
-                firmwareVersion = dummy.Substring((dummy.LastIndexOf("-") + 1), firmwareVersionCount - 1) ' software firmware version
+                Dim firmwareVersionCount As Int32 = dataHeader.Substring(dataHeader.LastIndexOf("-") + 1).Count
+                firmwareVersion = dataHeader.Substring((dataHeader.LastIndexOf("-") + 1), firmwareVersionCount - 1) ' software firmware version
                 Form3.lbl_Firmwareversion.Text = "Firmware version " & firmwareVersion
 
                 If firmwareVersion.Length > 3 Then
